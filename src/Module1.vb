@@ -32,8 +32,8 @@ Module Module1
     ''' Builds a tab-separated plain text report straight from the controls on Startform and
     ''' MainForm, so both forms must be loaded and filled first.
     ''' </summary>
-    Function WriteReport() As Text.StringBuilder
-        Dim report As New Text.StringBuilder
+    Function WriteReport() As System.Text.StringBuilder
+        Dim report As New System.Text.StringBuilder
         'Heading and general information
         report.AppendLine()
         report.AppendLine("EVLEBEX")

@@ -1,7 +1,5 @@
-Public Class Substance
+Partial Public Class Substance
   Private NameValue As String
-  Private NumDataValue As Integer
-  Private WavelengthValue() As Double
   Private ExtinctionCoeffValue() As Double
   Private QuantumYieldValue As Double()
   Private ConcentrationValue As Double
@@ -13,28 +11,6 @@ Public Class Substance
     End Get
     Set(ByVal value As String)
       NameValue = value
-    End Set
-  End Property
-
-  ''' <summary>
-  ''' Not set by the constructor, so it stays 0 unless assigned.
-  ''' </summary>
-  Public Property NumData() As Integer
-    Get
-      Return NumDataValue
-    End Get
-    Set(ByVal value As Integer)
-      NumDataValue = value
-    End Set
-  End Property
-
-  'Wavelength
-  Default Public Property Wavelength(ByVal Index As Integer) As Double
-    Get
-      Return WavelengthValue(Index)
-    End Get
-    Set(ByVal value As Double)
-      WavelengthValue(Index) = value
     End Set
   End Property
 

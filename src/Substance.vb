@@ -4,7 +4,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 ''' Holds one substance's UV spectrum, with wavelength and epsilon at matching indices, plus
 ''' per-month location values and per-month degradation values.
 ''' </summary>
-Public Class Substance
+Partial Public Class Substance
 
     Private NumDataValue As Integer
     Private WavelengthValue() As Double

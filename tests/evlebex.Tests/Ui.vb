@@ -1,0 +1,112 @@
+Imports System.Collections.Concurrent
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs every test's steps on one thread, as the program runs its forms on one UI thread; the
+''' default form instances (MainForm, Startform) belong to that thread.
+''' </summary>
+Friend Module Ui
+    Private ReadOnly Steps As New BlockingCollection(Of Action)
+    Private Worker As Thread
+
+    Sub Run(body As Action)
+        If Worker Is Nothing Then
+            ' The test host is not the program's exe: its database is the copy beside evlebex.exe.
+            dbsource = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "Evlebex.sqlite")
+            Worker = New Thread(Sub()
+                                    For Each s In Steps.GetConsumingEnumerable()
+                                        s()
+                                    Next
+                                End Sub)
+            Worker.IsBackground = True
+            Worker.SetApartmentState(ApartmentState.STA)
+            Worker.Start()
+        End If
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Using done As New ManualResetEventSlim
+            Steps.Add(Sub()
+                          Try
+                              body()
+                              Application.DoEvents()
+                          Catch ex As Exception
+                              failure = ExceptionDispatchInfo.Capture(ex)
+                          End Try
+                          done.Set()
+                      End Sub)
+            If Not done.Wait(120000) Then Throw New TimeoutException("The UI thread did not finish the step.")
+        End Using
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the step once the UI thread's message loop turns again: inside a modal dialog or
+    ''' Application.Run. Its failure is thrown by Failed.
+    ''' </summary>
+    Private LaterFailure As ExceptionDispatchInfo
+    Sub Later(stepBody As Action)
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               t.Dispose()
+                               Try
+                                   stepBody()
+                               Catch ex As Exception
+                                   LaterFailure = ExceptionDispatchInfo.Capture(ex)
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       f.Close()
+                                   Next
+                               End Try
+                           End Sub
+        t.Start()
+    End Sub
+
+    Sub ThrowLaterFailure()
+        Dim f = LaterFailure
+        LaterFailure = Nothing
+        If f IsNot Nothing Then f.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the message box that the next step opens and gives back the number of message boxes
+    ''' closed.
+    ''' </summary>
+    Function CloseMessageBoxes(stepBody As Action) As Integer
+        Dim closed As Integer = 0
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name.Contains("MessageBox") Then
+                                       f.Close()
+                                       closed += 1
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            stepBody()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return closed
+    End Function
+
+    ''' <summary>The program's forms, as its own code names them.</summary>
+    ReadOnly Property Forms As evlebex.My.MyProject.MyForms
+        Get
+            Return evlebex.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>A new Startform and MainForm, shown as Start shows them.</summary>
+    Function OpenMainForm() As evlebex.MainForm
+        Forms.MainForm = Nothing
+        Forms.Startform = Nothing
+        Forms.Startform.Show()
+        Forms.Startform.StartButton.PerformClick()
+        Return Forms.MainForm
+    End Function
+End Module

@@ -109,4 +109,17 @@ Friend Module Ui
         Forms.Startform.StartButton.PerformClick()
         Return Forms.MainForm
     End Function
+
+    ''' <summary>MainForm with a typed spectrum and concentration, then Calculate: Result opens.</summary>
+    Function OpenResult() As evlebex.Result
+        Dim main = OpenMainForm()
+        Forms.Result = Nothing
+        main.SubstanceTextBox.Text = "Test"
+        main.ConcTextBox.Text = "0.000001"
+        For Each row In {({"290", "20000", "0.1"}), ({"300", "15000", "0.1"}), ({"320", "8000", "0.1"}), ({"350", "2000", "0.1"}), ({"400", "0", "0.1"})}
+            main.ExpDataDGV.Rows.Add(row)
+        Next
+        main.CaliButton.PerformClick()
+        Return Forms.Result
+    End Function
 End Module

@@ -340,7 +340,7 @@ Public Class Result
             'Save chart tab 0 - substance
             For i As Integer = 0 To SubstanceComboBox.Items.Count - 1
                 SubstanceComboBox.SelectedIndex = i
-                s = folderBrowserDialog.SelectedPath + "\" + ReplaceSpaces(basename + TabPage1.Text) + "_" + SubstanceComboBox.SelectedItem + ".jpeg"
+                s = folderBrowserDialog.SelectedPath + Path.DirectorySeparatorChar + ReplaceSpaces(basename + TabPage1.Text) + "_" + SubstanceComboBox.SelectedItem + ".jpeg"
 
                 Using ms As New MemoryStream()
                     SubstanceSpectrumChart.SaveImage(ms, DataVisualization.Charting.ChartImageFormat.Jpeg)
@@ -352,7 +352,7 @@ Public Class Result
             SubstanceComboBox.SelectedIndex = existingIndex
 
             'Save chart tab 1 - water
-            s = folderBrowserDialog.SelectedPath + "\" + ReplaceSpaces(basename + TabPage4.Text) + ".jpeg"
+            s = folderBrowserDialog.SelectedPath + Path.DirectorySeparatorChar + ReplaceSpaces(basename + TabPage4.Text) + ".jpeg"
             Using ms As New MemoryStream()
                 WaterChart.SaveImage(ms, DataVisualization.Charting.ChartImageFormat.Jpeg)
                 Using bm As New Bitmap(ms)
@@ -364,7 +364,7 @@ Public Class Result
             existingIndex = MonthComboBox.SelectedIndex
             For i As Integer = 0 To MonthComboBox.Items.Count - 1
                 MonthComboBox.SelectedIndex = i
-                s = folderBrowserDialog.SelectedPath + "\" + ReplaceSpaces(basename + TabPage5.Text) + "_" + MonthComboBox.SelectedItem + ".jpeg"
+                s = folderBrowserDialog.SelectedPath + Path.DirectorySeparatorChar + ReplaceSpaces(basename + TabPage5.Text) + "_" + MonthComboBox.SelectedItem + ".jpeg"
                 Using ms As New MemoryStream()
                     LightChart.SaveImage(ms, DataVisualization.Charting.ChartImageFormat.Jpeg)
                     Using bm As New Bitmap(ms)
@@ -377,7 +377,7 @@ Public Class Result
             MonthComboBox.SelectedIndex = existingIndex
 
             'Save chart tab 3 - result:
-            s = folderBrowserDialog.SelectedPath + "\" + ReplaceSpaces(basename + TabPage2.Text) + ".jpeg"
+            s = folderBrowserDialog.SelectedPath + Path.DirectorySeparatorChar + ReplaceSpaces(basename + TabPage2.Text) + ".jpeg"
             Using ms As New MemoryStream()
                 ResultChart.SaveImage(ms, DataVisualization.Charting.ChartImageFormat.Jpeg)
                 Using bm As New Bitmap(ms)
@@ -386,7 +386,7 @@ Public Class Result
             End Using
 
             'Save report
-            s = folderBrowserDialog.SelectedPath + "\" + basename + "Report" + ".txt"
+            s = folderBrowserDialog.SelectedPath + Path.DirectorySeparatorChar + basename + "Report" + ".txt"
             ReportRichTextBox.SaveFile(s, RichTextBoxStreamType.PlainText)
 
             RememberMyLastPath = folderBrowserDialog.SelectedPath
@@ -451,8 +451,7 @@ Public Class Result
             End If
 
         Else
-            ' The chart image passes through the clipboard, replacing whatever the user had
-            ' copied. It is drawn at the page origin, not inside the margins.
+            ' The chart image is drawn at the page origin, not inside the margins.
             Using ms As New MemoryStream()
 
                 Select Case ResultTabControl.SelectedIndex
@@ -468,15 +467,10 @@ Public Class Result
                 End Select
 
                 Using bm As New Bitmap(ms)
-                    Clipboard.SetImage(bm)
+                    e.Graphics.DrawImage(bm, 0, 0)
                 End Using
 
             End Using
-
-            Dim b As Bitmap = Clipboard.GetDataObject.GetData("Bitmap", True)
-
-            e.Graphics.DrawImage(b, 0, 0)
-            b.Dispose()
 
         End If
     End Sub

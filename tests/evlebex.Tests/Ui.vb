@@ -122,4 +122,45 @@ Friend Module Ui
         main.CaliButton.PerformClick()
         Return Forms.Result
     End Function
+
+    ''' <summary>
+    ''' Runs xclip on X's clipboard, pumping the UI thread's messages meanwhile so that the
+    ''' program can answer it as the clipboard's owner; gives back what xclip printed.
+    ''' </summary>
+    Function XClip(args As String) As String
+        Return Clip("xclip", "-selection clipboard " & args, Nothing)
+    End Function
+
+    ''' <summary>
+    ''' Puts text on X's clipboard as another program owns it. xsel answers only text targets,
+    ''' as a spreadsheet does; xclip gives its text for every target, and Mono reads that as its
+    ''' own serialized formats.
+    ''' </summary>
+    Sub XSel(text As String)
+        Clip("xsel", "--clipboard --input", text)
+    End Sub
+
+    Private Function Clip(command As String, args As String, input As String) As String
+        Dim info As New ProcessStartInfo(command, args) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardInput = input IsNot Nothing}
+        ' Mono takes the clipboard over only as its messages are handled: a request sent at once
+        ' goes unanswered.
+        Pump(Date.Now.AddSeconds(1), Function() False)
+        Using p = Process.Start(info)
+            If input IsNot Nothing Then
+                p.StandardInput.Write(input)
+                p.StandardInput.Close()
+            End If
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            Pump(Date.Now.AddSeconds(20), Function() p.HasExited)
+            Return If(input Is Nothing, output.Result, "")
+        End Using
+    End Function
+
+    Private Sub Pump(until As Date, done As Func(Of Boolean))
+        While Not done() AndAlso Date.Now < until
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
 End Module

@@ -41,11 +41,13 @@ Friend Module Ui
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
+    Private LaterFailure As ExceptionDispatchInfo
+
     ''' <summary>
     ''' Runs the step once the UI thread's message loop turns again: inside a modal dialog or
-    ''' Application.Run. Its failure is thrown by Failed.
+    ''' Application.Run. A failure closes the open forms, ending that loop, and ThrowLaterFailure
+    ''' throws it.
     ''' </summary>
-    Private LaterFailure As ExceptionDispatchInfo
     Sub Later(stepBody As Action)
         Dim t As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()

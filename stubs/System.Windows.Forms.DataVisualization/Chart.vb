@@ -51,7 +51,7 @@ Public Class Chart
         g.SmoothingMode = SmoothingMode.AntiAlias
         Dim area = ChartAreas(0)
         Dim shown = Series.Where(Function(s) s.Enabled).ToList()
-        Dim points = shown.SelectMany(Function(s) s.Points).Where(Function(p) IsFinite(p.XValue) AndAlso IsFinite(p.YValues(0))).ToList()
+        Dim points = shown.SelectMany(AddressOf Drawable).ToList()
 
         ' Ranges: the axis's own bounds, else the data's, the y maximum rounded up to a tick
         Dim xMin = If(Double.IsNaN(area.AxisX.Minimum), If(points.Any(), points.Min(Function(p) p.XValue), 0), area.AxisX.Minimum)
@@ -120,7 +120,7 @@ Public Class Chart
         ' Series as lines
         g.SetClip(plot)
         For Each s In shown
-            Dim line = s.Points.Where(Function(p) IsFinite(p.XValue) AndAlso IsFinite(p.YValues(0))).Select(Function(p) New PointF(px(p.XValue), py(p.YValues(0)))).ToArray()
+            Dim line = Drawable(s).Select(Function(p) New PointF(px(p.XValue), py(p.YValues(0)))).ToArray()
             If line.Length > 1 Then
                 Using pen As New Pen(SeriesColor(s), s.BorderWidth)
                     g.DrawLines(pen, line)
@@ -142,6 +142,11 @@ Public Class Chart
 
     Private Function SeriesColor(s As Series) As Color
         Return If(s.Color.IsEmpty, Palette(Series.IndexOf(s) Mod Palette.Length), s.Color)
+    End Function
+
+    ''' <summary>The series' points that have a place on the chart: no NaN or infinity.</summary>
+    Private Shared Function Drawable(s As Series) As IEnumerable(Of DataPoint)
+        Return s.Points.Where(Function(p) IsFinite(p.XValue) AndAlso IsFinite(p.YValues(0)))
     End Function
 
     Private Shared Function IsFinite(v As Double) As Boolean

@@ -58,14 +58,12 @@ Public Class Chart
         Dim xMax = If(Double.IsNaN(area.AxisX.Maximum), If(points.Any(), points.Max(Function(p) p.XValue), 1), area.AxisX.Maximum)
         If xMax <= xMin Then xMax = xMin + 1
         Dim yMin = If(Double.IsNaN(area.AxisY.Minimum), If(points.Any(), points.Min(Function(p) p.YValues(0)), 0), area.AxisY.Minimum)
-        Dim yMax = area.AxisY.Maximum
-        If Double.IsNaN(yMax) Then
-            yMax = If(points.Any(), points.Max(Function(p) p.YValues(0)), yMin + 1)
-            If yMax <= yMin Then yMax = yMin + 1
+        Dim yMax = If(Double.IsNaN(area.AxisY.Maximum), If(points.Any(), points.Max(Function(p) p.YValues(0)), yMin + 1), area.AxisY.Maximum)
+        If yMax <= yMin Then yMax = yMin + 1
+        If Double.IsNaN(area.AxisY.Maximum) Then
             Dim stepY = TickStep(yMin, yMax)
             yMax = Math.Ceiling(yMax / stepY - 0.000000001) * stepY
         End If
-        If yMax <= yMin Then yMax = yMin + 1
 
         Dim xTicks = If(area.AxisX.IntervalType = DateTimeIntervalType.Months, MonthTicks(xMin, xMax), Ticks(xMin, xMax))
         Dim yTicks = Ticks(yMin, yMax)

@@ -501,7 +501,8 @@ Public Class Result
                 End Select
 
                 Using bm As New Bitmap(ms)
-                    Clipboard.SetImage(bm)
+                    ' A copy of its own: Mono's clipboard reads the image only when a program asks for it.
+                    Clipboard.SetImage(New Bitmap(bm))
                 End Using
             End Using
         End If

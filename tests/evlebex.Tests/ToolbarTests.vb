@@ -128,6 +128,8 @@ Public Class ToolbarTests
                    result.ResultTabControl.SelectedIndex = 3
                    result.KopierenToolStripButton.PerformClick()
                    Assert.Contains("PIXMAP", Ui.XClip("-o -t TARGETS"))
+                   ' Another program's paste: the chart itself, as PNG data.
+                   Assert.Contains("PNG" & vbCrLf, Ui.XClip("-o -t BITMAP"))
                End Sub)
     End Sub
 

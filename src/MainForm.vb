@@ -74,8 +74,8 @@ Public Class MainForm
                 Dim value2 As DataGridViewCell = GetTopLeftSelectedCell(.SelectedCells)
                 If Not IsNothing(value2) Then
                     Dim pasteText As String = Clipboard.GetText(TextDataFormat.Text)
-                    Dim columnIndex As Integer = .SelectedCells.Item(0).ColumnIndex
-                    Dim rowIndex As Integer = .SelectedCells.Item(0).RowIndex
+                    Dim columnIndex As Integer = value2.ColumnIndex
+                    Dim rowIndex As Integer = value2.RowIndex
                     Dim colCount As Integer = .Columns.Count
                     ' Text copied from Excel ends with a line break, so the last split piece is
                     ' empty and the loop stops at Length - 2. Text without a trailing break loses
@@ -88,7 +88,7 @@ Public Class MainForm
                         Dim rowCount As Integer = .Rows.Count
                         For x As Integer = 0 To pastedRowCells.Length - 1
                             'skip data that does not fit into the grid
-                            If (y > rowCount - 1 OrElse x + 1 > colCount) Then
+                            If (rowIndex + y > rowCount - 1 OrElse columnIndex + x + 1 > colCount) Then
                                 Continue For
                             End If
 

@@ -35,6 +35,12 @@ Public Class ToolbarTests
                    main.ExpDataDGV.CurrentCell = main.ExpDataDGV.Item(0, 0)
                    main.PasteToolStripMenuItem.PerformClick()
                    Assert.Equal({"290", "100", "0.5", "300", "50", "0.25"}, {0, 1}.SelectMany(Function(r) {0, 1, 2}.Select(Function(c) CStr(main.ExpDataDGV.Item(c, r).Value))))
+
+                   ' From a cell right of the first column, what runs past the last column is left out.
+                   Ui.XSel("90" & vbTab & "0.4" & vbTab & "7" & vbCrLf)
+                   main.ExpDataDGV.CurrentCell = main.ExpDataDGV.Item(1, 1)
+                   main.PasteToolStripMenuItem.PerformClick()
+                   Assert.Equal({"300", "90", "0.4"}, {0, 1, 2}.Select(Function(c) CStr(main.ExpDataDGV.Item(c, 1).Value)))
                End Sub)
     End Sub
 

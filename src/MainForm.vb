@@ -172,11 +172,12 @@ Public Class MainForm
             SQLcommand = New SQLiteCommand("SELECT Name, Depth_in_cm FROM T_water", SQLconnection)
             SDA.SelectCommand = SQLcommand
             SDA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
             SQLcommand.Dispose()
             SQLconnection.Close()
             SQLconnection.Dispose()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
         End Try
         ' fill combobox with water bodies
         Dim i As Integer = 0
@@ -202,11 +203,12 @@ Public Class MainForm
             SQLcommand = New SQLiteCommand("SELECT Location FROM T_Location", SQLconnection)
             SDA.SelectCommand = SQLcommand
             SDA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
             SQLcommand.Dispose()
             SQLconnection.Close()
             SQLconnection.Dispose()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
         End Try
         ' fill combobox with locations
         For Each dataRow In DT.Rows
@@ -234,11 +236,12 @@ Public Class MainForm
             SQLcommand = New SQLiteCommand("SELECT Name_of_Month FROM T_Month WHERE Location_ID =" & (LocationComboBox.SelectedIndex + 1).ToString, SQLconnection)
             SDA.SelectCommand = SQLcommand
             SDA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
             SQLcommand.Dispose()
             SQLconnection.Close()
             SQLconnection.Dispose()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
         End Try
         ' fill combobox with months
         For Each dataRow In DT.Rows
@@ -660,11 +663,12 @@ Public Class MainForm
             SQLcommand = New SQLiteCommand("SELECT Wavelength, Absorption FROM T_Absorption WHERE Water_ID =" & (WaterComboBox.SelectedIndex + 1).ToString, SQLconnection)
             SDA.SelectCommand = SQLcommand
             SDA.Fill(DT)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
             SQLcommand.Dispose()
             SQLconnection.Close()
             SQLconnection.Dispose()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
         End Try
         ' fill DGV with absorption data
         With WaterDataGridView
@@ -697,10 +701,11 @@ Public Class MainForm
             SQLcommand = New SQLiteCommand(StrSQL, SQLconnection)
             SDA.SelectCommand = SQLcommand
             SDA.Fill(DT)
-            SQLcommand.Dispose()
-            SQLconnection.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            SQLcommand.Dispose()
+            SQLconnection.Close()
         End Try
         ' fill DGV
         With LightDataGridView
@@ -721,10 +726,12 @@ Public Class MainForm
             SQLcommand = New SQLiteCommand(StrSQL, SQLconnection)
             SDA.SelectCommand = SQLcommand
             SDA.Fill(DT)
-            SQLcommand.Dispose()
-            SQLconnection.Close()
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            SQLcommand.Dispose()
+            SQLconnection.Close()
+            SQLconnection.Dispose()
         End Try
         ' fill MontlyData
         For Each dataRow In DT.Rows

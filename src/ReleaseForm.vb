@@ -35,11 +35,12 @@ Public Class ReleaseForm
             command = New SQLiteCommand("SELECT Date, Version, Note FROM Version", connect)
             dataAdapter.SelectCommand = command
             dataAdapter.Fill(dbTable)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
             command.Dispose()
             connect.Close()
             connect.Dispose()
-        Catch ex As Exception
-            MsgBox(ex.ToString)
         End Try
         ' Rows appear in the order SQLite returns them; the query has no ORDER BY.
         For Each row In dbTable.Rows

@@ -445,6 +445,7 @@ Public Class Result
                 iOffset = iOffset + 1
                 StartY = StartY + LineHeight
             Loop
+            brush.Dispose()
 
             If iOffset < iArraySize Then
                 e.HasMorePages = True

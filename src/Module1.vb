@@ -135,9 +135,10 @@ Module Module1
             For j = 0 To .Rows.Count - 1
                 For k = 0 To .ColumnCount - 1
                     If .Columns(k).Visible = True Then
-                        ' An empty cell writes no tab, so the later values in that row shift one
-                        ' column left.
+                        ' An empty cell of a data row writes its tab alone, so the later values keep
+                        ' their columns; the empty new-row line stays empty.
                         If .Item(k, j).Value Is Nothing Then
+                            If Not .Rows(j).IsNewRow Then streamtext = streamtext & vbTab
                         Else
                             streamtext = streamtext & .Item(k, j).Value.ToString & vbTab
                         End If

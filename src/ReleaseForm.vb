@@ -12,14 +12,14 @@ Public Class ReleaseForm
         Version.Text = "Version 3.0 (03.05.2019)"
         ContactRichTextBox.BackColor = Color.White
         ContactRichTextBox.Text = "Dr. Jane Sample" & ControlChars.NewLine
-        ContactRichTextBox.SelectAll()
+        ContactRichTextBox.Select(0, ContactRichTextBox.Lines(0).Length)
         ContactRichTextBox.SelectionColor = Color.FromArgb(57, 142, 196)
         ContactRichTextBox.DeselectAll()
-        ContactRichTextBox.Text += "Sample Institute" & ControlChars.NewLine
-        ContactRichTextBox.Text += "Example Street 1" & ControlChars.NewLine
-        ContactRichTextBox.Text += "12345 Sampletown, Germany" & ControlChars.NewLine
-        ContactRichTextBox.Text += "Phone +49 0000 000-000" & ControlChars.NewLine
-        ContactRichTextBox.Text += "jane.sample@institute.example"
+        ContactRichTextBox.AppendText("Sample Institute" & ControlChars.NewLine)
+        ContactRichTextBox.AppendText("Example Street 1" & ControlChars.NewLine)
+        ContactRichTextBox.AppendText("12345 Sampletown, Germany" & ControlChars.NewLine)
+        ContactRichTextBox.AppendText("Phone +49 0000 000-000" & ControlChars.NewLine)
+        ContactRichTextBox.AppendText("jane.sample@institute.example")
 
         ReleaseRichTextBox.BackColor = Color.White
 

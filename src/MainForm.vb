@@ -399,7 +399,7 @@ Public Class MainForm
         LoadWaterData()
         ' make water
         Dim waterBody As New Water(WaterComboBox.SelectedItem, Wavelength, WaterExtinctioncoefficient)
-        waterBody.WaterId = WaterComboBox.SelectedIndex
+        waterBody.WaterId = WaterComboBox.SelectedIndex + 1
         ' The combo index doubles as the index into waterdepth, and both follow the database row
         ' order.
         waterBody.Depth = waterdepth(WaterComboBox.SelectedIndex)

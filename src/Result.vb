@@ -478,6 +478,8 @@ Public Class Result
 
     Private Sub KopierenToolStripButton_Click(sender As Object, e As EventArgs) Handles KopierenToolStripButton.Click
         If ResultTabControl.SelectedIndex = 4 Then
+            ' No selection copies nothing: SetText refuses empty text.
+            If ReportRichTextBox.SelectionLength = 0 Then Exit Sub
             Dim dataObj As New DataObject()
             ' Only the current selection is copied, as both RTF and plain text. The True argument
             ' keeps the data on the clipboard after the program exits.

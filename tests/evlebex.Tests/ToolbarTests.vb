@@ -130,6 +130,10 @@ Public Class ToolbarTests
                    result.KopierenToolStripButton.PerformClick()
                    Assert.Contains("RICHTEXTFORMAT", Ui.XClip("-o -t TARGETS"))
                    Assert.Contains("RESULTS OF THE CALCULATION", Ui.XClip("-o"))
+                   ' With nothing selected, Copy leaves the clipboard as it was.
+                   result.ReportRichTextBox.DeselectAll()
+                   result.KopierenToolStripButton.PerformClick()
+                   Assert.Contains("RESULTS OF THE CALCULATION", Ui.XClip("-o"))
 
                    result.ResultTabControl.SelectedIndex = 3
                    result.KopierenToolStripButton.PerformClick()

@@ -15,7 +15,7 @@ Public Class MainForm
     Dim Wavelength(1000) As Double
     Dim WaterExtinctioncoefficient(1000) As Double
     Dim SubstanceExtinctioncoefficient(1000) As Double
-    Dim LightExtinctioncoefficient(1000) As Double
+    Dim LightIntensity(1000) As Double
     Dim Quantumyield(1000) As Double
     ''' <summary>
     ''' Shared by all three loaders and reset by each, so it has to be read right after the load it
@@ -420,7 +420,7 @@ Public Class MainForm
             ' load lightdata
             LoadLightData()
             ' make radiation
-            Dim sun As New Radiation(LocationComboBox.SelectedItem, Wavelength, LightExtinctioncoefficient)
+            Dim sun As New Radiation(LocationComboBox.SelectedItem, Wavelength, LightIntensity)
             sun.LocationId = LocationComboBox.SelectedIndex + 1
             sun.Month = MonthComboBox.SelectedItem
             sun.MonthId = MonthComboBox.SelectedIndex + 1
@@ -594,7 +594,7 @@ Public Class MainForm
         ' Initialise light data
         For i = 0 To 1000 Step 1
             Wavelength(i) = 0
-            LightExtinctioncoefficient(i) = 0
+            LightIntensity(i) = 0
         Next i
 
         ' Load Data from DGV into Vectors
@@ -610,7 +610,7 @@ Public Class MainForm
                 If .Item("Int", i).Value Is Nothing Then
 
                 Else
-                    LightExtinctioncoefficient(i) = .Item("Int", i).Value
+                    LightIntensity(i) = .Item("Int", i).Value
                 End If
             Next i
             num_data = .Rows.Count() - 2
@@ -618,20 +618,20 @@ Public Class MainForm
 
 
         ' Interpolate DGV values to linespecturm resolution
-        Dim LightExtinctioncoefficientC(800) As Double
+        Dim LightIntensityC(800) As Double
         Dim k As Integer = 0
 
         For i = 0 To 800 Step 1
-            LightExtinctioncoefficientC(i) = 0
+            LightIntensityC(i) = 0
 
             If (Wavelength(k) <= i) Then
-                LightExtinctioncoefficientC(i) = LINT({Wavelength(k), Wavelength(k + 1)}, {LightExtinctioncoefficient(k), LightExtinctioncoefficient(k + 1)}, i)
+                LightIntensityC(i) = LINT({Wavelength(k), Wavelength(k + 1)}, {LightIntensity(k), LightIntensity(k + 1)}, i)
                 If (Wavelength(k + 1) <= i) Then
                     k += 1
                 End If
             End If
             If (k >= num_data) Then
-                LightExtinctioncoefficientC(i) = 0
+                LightIntensityC(i) = 0
             End If
 
         Next
@@ -639,7 +639,7 @@ Public Class MainForm
         ' Write back interpolated Values to Vector
         For i = 0 To 800 Step 1
             Wavelength(i) = i
-            LightExtinctioncoefficient(i) = LightExtinctioncoefficientC(i)
+            LightIntensity(i) = LightIntensityC(i)
         Next i
 
     End Sub

@@ -71,11 +71,11 @@ Public Class MainForm
                 Dim pastedRows() As String = Nothing
                 Dim pastedRowCells() As String = Nothing
                 Dim separator2() As Char = {ControlChars.Tab}
-                Dim value2 As DataGridViewCell = GetTopLeftSelectedCell(.SelectedCells)
-                If Not IsNothing(value2) Then
+                Dim topLeftCell As DataGridViewCell = GetTopLeftSelectedCell(.SelectedCells)
+                If Not IsNothing(topLeftCell) Then
                     Dim pasteText As String = Clipboard.GetText(TextDataFormat.Text)
-                    Dim columnIndex As Integer = value2.ColumnIndex
-                    Dim rowIndex As Integer = value2.RowIndex
+                    Dim columnIndex As Integer = topLeftCell.ColumnIndex
+                    Dim rowIndex As Integer = topLeftCell.RowIndex
                     Dim colCount As Integer = .Columns.Count
                     ' Text copied from Excel ends with a line break, so the last split piece is
                     ' empty and the loop stops at Length - 2. Text without a trailing break loses
@@ -101,7 +101,7 @@ Public Class MainForm
                                 If Not Validate() Then
                                     Return
                                 End If
-                                .CurrentCell = value2
+                                .CurrentCell = topLeftCell
                                 .EndEdit()
                             End If
 

@@ -236,7 +236,7 @@ Public Class Result
         End With
     End Sub
 
-    Private Sub SpectrumChart_Click(sender As Object, e As EventArgs) Handles SubstanceSpectrumChart.Click
+    Private Sub SubstanceSpectrumChart_Click(sender As Object, e As EventArgs) Handles SubstanceSpectrumChart.Click
 
     End Sub
 

@@ -14,7 +14,7 @@ Public Class Startform
         MainForm.Show()
     End Sub
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubTitleLabel.Click
+    Private Sub SubTitleLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubTitleLabel.Click
 
     End Sub
 End Class

@@ -267,7 +267,7 @@ Public Class MainForm
             For i = 0 To .Columns.Count - 1
                 'center text in columns
                 .Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-                .Columns(i).HeaderCell.Style.Alignment = CType(.Columns(i).DefaultCellStyle.Alignment, DataGridViewContentAlignment)
+                .Columns(i).HeaderCell.Style.Alignment = .Columns(i).DefaultCellStyle.Alignment
                 'disable ability to sort by click on columns
                 .Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
             Next
@@ -293,7 +293,7 @@ Public Class MainForm
             For i = 0 To .Columns.Count - 1
                 'center text in columns
                 .Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-                .Columns(i).HeaderCell.Style.Alignment = CType(.Columns(i).DefaultCellStyle.Alignment, DataGridViewContentAlignment)
+                .Columns(i).HeaderCell.Style.Alignment = .Columns(i).DefaultCellStyle.Alignment
                 'disable ability to sort by click on columns
                 .Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
 
@@ -321,7 +321,7 @@ Public Class MainForm
             For i = 0 To .Columns.Count - 1
                 'center text in columns
                 .Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-                .Columns(i).HeaderCell.Style.Alignment = CType(.Columns(i).DefaultCellStyle.Alignment, DataGridViewContentAlignment)
+                .Columns(i).HeaderCell.Style.Alignment = .Columns(i).DefaultCellStyle.Alignment
                 'disable ability to sort by click on columns
                 .Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
 

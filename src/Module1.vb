@@ -126,7 +126,7 @@ Module Module1
         With DGV
             For i = 0 To .ColumnCount - 1
                 If .Columns(i).Visible = True Then
-                    streamtext = streamtext & .Columns(i).HeaderText.ToString & vbTab
+                    streamtext = streamtext & .Columns(i).HeaderText & vbTab
                 End If
             Next i
             ' Rows end with a carriage return only, with no line feed.

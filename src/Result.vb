@@ -51,35 +51,31 @@ Public Class Result
         ' (-1), the index does not change, no event fires and the light chart is left undrawn.
         MonthComboBox.SelectedIndex = MainForm.MonthComboBox.SelectedIndex
 
-        Dim F As RichTextBox
-        F = ReportRichTextBox
-        F.Text = ""
-        F.Text = WriteReport.ToString
+        ReportRichTextBox.Text = ""
+        ReportRichTextBox.Text = WriteReport.ToString
 
-        F.SelectAll()
+        ReportRichTextBox.SelectAll()
         ' These default tabs cover the whole report, and the section selections below override
         ' them. The font is set last, on all text, so that it reaches every section.
-        F.SelectionTabs = New Integer() {300, 400}
+        ReportRichTextBox.SelectionTabs = New Integer() {300, 400}
 
         'Marks selection beginning and end
-        F.Select(F.Find("UV-Spectrum of the substance"), F.Find("RESULTS OF THE CALCULATION"))
+        ReportRichTextBox.Select(ReportRichTextBox.Find("UV-Spectrum of the substance"), ReportRichTextBox.Find("RESULTS OF THE CALCULATION"))
 
         'Sets tabs
-        F.SelectionTabs = New Integer() {150, 350, 500}
+        ReportRichTextBox.SelectionTabs = New Integer() {150, 350, 500}
 
         'Marks selection beginning and end
-        F.Select(F.Find("RESULTS OF THE CALCULATION"), F.Text.Length)
+        ReportRichTextBox.Select(ReportRichTextBox.Find("RESULTS OF THE CALCULATION"), ReportRichTextBox.Text.Length)
 
         'Sets tabs
-        F.SelectionTabs = New Integer() {80, 160, 240, 320, 400, 480, 560}
+        ReportRichTextBox.SelectionTabs = New Integer() {80, 160, 240, 320, 400, 480, 560}
 
         'Force Instand to select at position 0
-        F.SelectAll()
+        ReportRichTextBox.SelectAll()
 
         'Set font
-        F.SelectionFont = New Drawing.Font("Courier New", 9, FontStyle.Regular)
-
-        F = Nothing
+        ReportRichTextBox.SelectionFont = New Drawing.Font("Courier New", 9, FontStyle.Regular)
     End Sub
     
     ''' <summary>

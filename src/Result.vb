@@ -151,7 +151,7 @@ Public Class Result
                 .Series(0).Enabled = True
             End If
 
-            'Change Ablavelength color and numbers
+            ' Light and water get their own colours, and light its number format
             If InputChart.Name = "LightChart" Then
                 .Series(0).Color = Drawing.Color.Gold
                 ' Light values are shown in scientific notation.

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 Public Class CalculateTests
-    ''' <summary>Job 7: CheckInput's messages stop the run; good input gives every month and opens Result.</summary>
+    ''' <summary>CheckInput's messages stop the run; good input gives every month and opens Result.</summary>
     <Fact>
     Sub CalculateChecksInputThenComputesEveryMonth()
         Ui.Run(Sub()
@@ -31,7 +31,7 @@ Public Class CalculateTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 8: Result's tabs hold the charts of the inputs and results, and the report.</summary>
+    ''' <summary>Result's tabs hold the charts of the inputs and results, and the report.</summary>
     <Fact>
     Sub ResultShowsChartsAndReport()
         Ui.Run(Sub()

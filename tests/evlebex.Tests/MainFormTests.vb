@@ -1,5 +1,5 @@
 Public Class MainFormTests
-    ''' <summary>Job 2: the three combo boxes and both grids fill from the database.</summary>
+    ''' <summary>The three combo boxes and both grids fill from the database.</summary>
     <Fact>
     Sub LoadFillsTheInputsFromTheDatabase()
         Ui.Run(Sub()
@@ -14,7 +14,7 @@ Public Class MainFormTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 3: another water body brings its own spectrum and depth.</summary>
+    ''' <summary>Another water body brings its own spectrum and depth.</summary>
     <Fact>
     Sub WaterBodyBringsItsSpectrumAndDepth()
         Ui.Run(Sub()
@@ -27,7 +27,7 @@ Public Class MainFormTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 4: a month or a location brings its own light spectrum and values.</summary>
+    ''' <summary>A month or a location brings its own light spectrum and values.</summary>
     <Fact>
     Sub MonthAndLocationBringTheirLight()
         Ui.Run(Sub()
@@ -46,7 +46,7 @@ Public Class MainFormTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 14: About lists the release history from the Version table.</summary>
+    ''' <summary>About lists the release history from the Version table.</summary>
     <Fact>
     Sub AboutListsTheReleaseHistory()
         Ui.Run(Sub()
@@ -63,7 +63,7 @@ Public Class MainFormTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 15: Check updates tells the installed version and its date.</summary>
+    ''' <summary>Check updates tells the installed version and its date.</summary>
     <Fact>
     Sub CheckUpdatesTellsVersionAndDate()
         Ui.Run(Sub()

@@ -1,5 +1,5 @@
 Public Class StartTests
-    ''' <summary>Job 1: the program's own start makes Startform, and Start opens MainForm.</summary>
+    ''' <summary>The program's own start makes Startform, and Start opens MainForm.</summary>
     <Fact>
     Sub StartShowsStartformAndStartOpensMainForm()
         Ui.Run(Sub()

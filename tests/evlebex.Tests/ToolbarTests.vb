@@ -2,7 +2,7 @@ Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Reflection
 
-''' <summary>The jobs that end at the host: the clipboard, files, the printer, and closing.</summary>
+''' <summary>What ends at the host: the clipboard, files, the printer, and closing.</summary>
 Public Class ToolbarTests
     Private Shared Function NewFolder() As String
         Dim dir = Path.Combine(Path.GetTempPath(), "evlebex-" & Guid.NewGuid().ToString("N"))
@@ -26,7 +26,7 @@ Public Class ToolbarTests
                  End Sub)
     End Sub
 
-    ''' <summary>Job 5: tab-separated rows from the clipboard land in the substance grid.</summary>
+    ''' <summary>Tab-separated rows from the clipboard land in the substance grid.</summary>
     <Fact>
     Sub PasteFromClipboardFillsTheGrid()
         Ui.Run(Sub()
@@ -44,7 +44,7 @@ Public Class ToolbarTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 6: the substance grid with its headers is on the clipboard as text.</summary>
+    ''' <summary>The substance grid with its headers is on the clipboard as text.</summary>
     <Fact>
     Sub CopyIntoClipboardPutsTheGridAsText()
         Ui.Run(Sub()
@@ -57,7 +57,7 @@ Public Class ToolbarTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 9 and 10: Save writes the report or the chart; Save all writes every chart and the report.</summary>
+    ''' <summary>Save writes the report or the chart; Save all writes every chart and the report.</summary>
     <Fact>
     Sub SaveAndSaveAllWriteTheFiles()
         Ui.Run(Sub()
@@ -95,7 +95,7 @@ Public Class ToolbarTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 11: the report prints its lines over pages; a chart prints on one page.</summary>
+    ''' <summary>The report prints its lines over pages; a chart prints on one page.</summary>
     <Fact>
     Sub PrintPagesTheReportAndPrintsAChart()
         Ui.Run(Sub()
@@ -120,7 +120,7 @@ Public Class ToolbarTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 12: Copy puts the selected report text, or the chart as an image, on the clipboard.</summary>
+    ''' <summary>Copy puts the selected report text, or the chart as an image, on the clipboard.</summary>
     <Fact>
     Sub CopyPutsReportTextOrChartOnTheClipboard()
         Ui.Run(Sub()
@@ -143,7 +143,7 @@ Public Class ToolbarTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 13: Cancel closes Result, enables MainForm and restores its location.</summary>
+    ''' <summary>Cancel closes Result, enables MainForm and restores its location.</summary>
     <Fact>
     Sub CancelReturnsToTheInputs()
         Ui.Run(Sub()
@@ -157,7 +157,7 @@ Public Class ToolbarTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 16: Exit, from the menu, closes the program's forms.</summary>
+    ''' <summary>Exit, from the menu, closes the program's forms.</summary>
     <Fact>
     Sub ExitClosesTheForms()
         Ui.Run(Sub()
